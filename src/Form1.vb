@@ -1,5 +1,5 @@
 Public Class Form1
-    Public pooperlooper As Integer = 0
+    Public facesShown As Integer = 0
     Public die As String
     Public shaker As String
     Public shaker2 As String
@@ -9,7 +9,7 @@ Public Class Form1
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        pooperlooper += 1
+        facesShown += 1
 
 
 10:     Randomize()
@@ -41,7 +41,7 @@ Public Class Form1
 
         ' Timer1 ticks every 300 ms, so five ticks give about 1.5 seconds of changing faces; the
         ' face from the fifth tick is the result.
-        If pooperlooper = 5 Then
+        If facesShown = 5 Then
             Timer1.Enabled = False
         Else
 
@@ -49,7 +49,7 @@ Public Class Form1
     End Sub
 
     Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
-        pooperlooper = 0
+        facesShown = 0
         shaker = 0
         Timer1.Enabled = True
         Timer2.Enabled = True
@@ -96,7 +96,7 @@ Public Class Form1
         End If
         If e.KeyCode = Keys.Enter Then
 
-            pooperlooper = 0
+            facesShown = 0
             shaker = 0
             Timer1.Enabled = True
             Timer2.Enabled = True
@@ -106,7 +106,7 @@ Public Class Form1
 
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
-        pooperlooper = 0
+        facesShown = 0
         shaker = 0
         Timer1.Enabled = True
         Timer2.Enabled = True

@@ -46,7 +46,7 @@ Public Class Form1Tests
             End While
             Assert.InRange(clock.ElapsedMilliseconds, 1400, 5000)
             Assert.False(form.Timer1.Enabled Or form.Timer2.Enabled)
-            Assert.Equal(5, form.pooperlooper)
+            Assert.Equal(5, form.facesShown)
             Assert.InRange(CInt(form.die), 0, 5)
             Dim face = CType(PocketRoller.My.Resources.ResourceManager.GetObject("_" & (CInt(form.die) + 1)), Bitmap)
             Assert.Equal(face.GetPixel(80, 80), CType(form.PictureBox1.Image, Bitmap).GetPixel(80, 80))
