@@ -1,8 +1,8 @@
 Public Class Form1
     Public facesShown As Integer = 0
     Public die As String
-    Public shaker As String
-    Public shaker2 As String
+    Public shakeDirection As String
+    Public shakeOffset As String
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
         MsgBox("Developed by Jane Doe. jane.doe@example.com." + vbCr + "Sample Studio. www.sample.example")
 
@@ -50,7 +50,7 @@ Public Class Form1
 
     Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
         facesShown = 0
-        shaker = 0
+        shakeDirection = 0
         Timer1.Enabled = True
         Timer2.Enabled = True
     End Sub
@@ -68,17 +68,17 @@ Public Class Form1
 
             Randomize()
 
-            ' shaker picks left (1) or right (2); shaker2 is an offset of 10 to 34 pixels.
-            shaker = Int(Rnd() * 2) + 1
-            shaker2 = Int(Rnd() * 25) + 10
+            ' shakeDirection picks left (1) or right (2); shakeOffset is 10 to 34 pixels.
+            shakeDirection = Int(Rnd() * 2) + 1
+            shakeOffset = Int(Rnd() * 25) + 10
 
-            If shaker = 1 Then
+            If shakeDirection = 1 Then
 
-                PictureBox1.Left = PictureBox1.Left - Val(shaker2)
+                PictureBox1.Left = PictureBox1.Left - Val(shakeOffset)
             End If
-            If shaker = 2 Then
+            If shakeDirection = 2 Then
 
-                PictureBox1.Left = PictureBox1.Left + Val(shaker2)
+                PictureBox1.Left = PictureBox1.Left + Val(shakeOffset)
 
             End If
         End If
@@ -97,7 +97,7 @@ Public Class Form1
         If e.KeyCode = Keys.Enter Then
 
             facesShown = 0
-            shaker = 0
+            shakeDirection = 0
             Timer1.Enabled = True
             Timer2.Enabled = True
 
@@ -107,7 +107,7 @@ Public Class Form1
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         facesShown = 0
-        shaker = 0
+        shakeDirection = 0
         Timer1.Enabled = True
         Timer2.Enabled = True
     End Sub
